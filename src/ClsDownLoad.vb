@@ -17,6 +17,7 @@ Public Class ClsDownLoad
         ' Decodes with the system ANSI code page.
         sr = New IO.StreamReader(wbrue.GetResponseStream, System.Text.Encoding.Default)
         mystr = sr.ReadToEnd
+        sr.Close()
         Return mystr
     End Function
 
