@@ -159,8 +159,8 @@ L0:
         End
     End Sub
     ''' <summary>
-    ''' Collection needs at least one task. Start is only called while the thread is still
-    ''' Unstarted.
+    ''' Collection needs at least one task. An unstarted thread is started; after a thread was
+    ''' aborted, a new one collects the tasks left.
     ''' </summary>
     Private Sub BtnStartC_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnStartC.Click
         '开始采集
@@ -171,8 +171,9 @@ L0:
                 BtnStopC.Enabled = True
                 BtnContiC.Enabled = False
                 BtnStartC.Enabled = False
-            ElseIf CollectionThread.ThreadState = System.Threading.ThreadState.Aborted Or CollectionThread.ThreadState = System.Threading.ThreadState.AbortRequested Then
-                CollectionThread.Resume()
+            ElseIf (CollectionThread.ThreadState And (System.Threading.ThreadState.Aborted Or System.Threading.ThreadState.AbortRequested)) <> 0 Then
+                CollectionThread = New Thread(AddressOf Collection)
+                CollectionThread.Start()
                 BtnPauseC.Enabled = True
                 BtnStopC.Enabled = True
                 BtnContiC.Enabled = False
@@ -238,8 +239,8 @@ L0:
         Next
     End Sub
     Private Sub BtnStopC_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnStopC.Click
-        ' Stop acts only while the thread is Running. A paused thread is not stopped here.
-        If CollectionThread.ThreadState = System.Threading.ThreadState.Running Then
+        ' Stop acts while the thread runs or waits for its page. A paused thread is not stopped here.
+        If CollectionThread.ThreadState = System.Threading.ThreadState.Running Or CollectionThread.ThreadState = System.Threading.ThreadState.WaitSleepJoin Then
             CollectionThread.Abort()
             BtnContiC.Enabled = True
             BtnStartC.Enabled = True
@@ -252,8 +253,9 @@ L0:
             BtnStopC.Enabled = True
             BtnContiC.Enabled = False
             BtnStartC.Enabled = False
-        ElseIf CollectionThread.ThreadState = System.Threading.ThreadState.Aborted Or CollectionThread.ThreadState = System.Threading.ThreadState.AbortRequested Then
-            CollectionThread.Resume()
+        ElseIf (CollectionThread.ThreadState And (System.Threading.ThreadState.Aborted Or System.Threading.ThreadState.AbortRequested)) <> 0 Then
+            CollectionThread = New Thread(AddressOf Collection)
+            CollectionThread.Start()
             BtnPauseC.Enabled = True
             BtnStopC.Enabled = True
             BtnContiC.Enabled = False
@@ -267,9 +269,9 @@ L0:
         End If
     End Sub
     Private Sub BtnPauseC_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnPauseC.Click
-        If CollectionThread.ThreadState = System.Threading.ThreadState.Running Then
-            ' Pause acts only on a running thread. Continue then resumes it from the Suspended
-            ' state.
+        If CollectionThread.ThreadState = System.Threading.ThreadState.Running Or CollectionThread.ThreadState = System.Threading.ThreadState.WaitSleepJoin Then
+            ' Pause acts on a thread that runs or waits for its page. Continue then resumes it
+            ' from the Suspended state.
             CollectionThread.Suspend()
             BtnContiC.Enabled = True
         End If
