@@ -1,0 +1,82 @@
+Imports System.Threading
+
+Public Class CollectTests
+    Private Sub WaitUntilDone(ByVal main As frmMain)
+        WaitFor(Function() Items(main, "ListTask").Length = 0 AndAlso Find(Of Button)(main, "BtnStartC").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub CollectStoresCutPagesAndListsFailedOnes()
+        Dim database = Articles.Create()
+        Using server As New PageServer With {.Delay = 300}
+            server.Add("a1")
+            server.Add("a2")
+            server.Add("a4")
+            Dim main = OpenMain()
+            Configure(main, database, server.Url & "a*.html", 1, 4)
+            Click(main, "BtnFndTask")
+            Click(main, "BtnStartC")
+            WaitUntilDone(main)
+            Assert.Equal({"Title a1|Body a1|7", "Title a2|Body a2|7", "Title a4|Body a4|7"}, Rows(database))
+            Assert.Equal({server.Url & "a3.html"}, Items(main, "ListError"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StartWithoutTasksGivesMessage()
+        Dim main = OpenMain()
+        Click(main, "BtnStartC")
+        Assert.Equal({"采集出错: 对不起,您还未生成任务列表！"}, Messages)
+    End Sub
+
+    <Fact>
+    Public Sub ImportedErrorsAreCollectedAgain()
+        Dim database = Articles.Create()
+        Using server As New PageServer With {.Delay = 100}
+            server.Add("r1")
+            Dim main = OpenMain()
+            Configure(main, database, server.Url & "r*.html", 1, 2)
+            Click(main, "BtnFndTask")
+            Click(main, "BtnStartC")
+            WaitUntilDone(main)
+            server.Add("r2")
+            Click(main, "BtnAddErrList")
+            Assert.Equal({server.Url & "r2.html"}, Items(main, "ListTask"))
+            Click(main, "BtnStartC")
+            WaitUntilDone(main)
+            Assert.Equal({"Title r1|Body r1|7", "Title r2|Body r2|7"}, Rows(database))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PauseHoldsContinueResumesAndStopLeavesTasksToContinue()
+        Dim database = Articles.Create()
+        Using server As New PageServer With {.Delay = 400}
+            Dim names = {"p1", "p2", "p3", "p4", "p5", "p6"}
+            For Each name In names
+                server.Add(name)
+            Next
+            Dim main = OpenMain()
+            Configure(main, database, server.Url & "p*.html", 1, 6)
+            Click(main, "BtnFndTask")
+            Click(main, "BtnStartC")
+            Click(main, "BtnPauseC")
+            ' The suspend takes hold once the page that the worker waits for has arrived.
+            Thread.Sleep(1000)
+            Dim held = Rows(database).Count
+            Thread.Sleep(1000)
+            Assert.Equal(held, Rows(database).Count)
+            Click(main, "BtnContiC")
+            WaitFor(Function() Rows(database).Count > held + 1)
+            Click(main, "BtnStopC")
+            Thread.Sleep(1000)
+            Dim stopped = Rows(database).Count
+            Assert.NotEmpty(Items(main, "ListTask"))
+            Thread.Sleep(1000)
+            Assert.Equal(stopped, Rows(database).Count)
+            Click(main, "BtnContiC")
+            WaitUntilDone(main)
+            Assert.Equal(names.Select(Function(name) "Title " & name & "|Body " & name & "|7"), Rows(database).Distinct())
+        End Using
+    End Sub
+End Class

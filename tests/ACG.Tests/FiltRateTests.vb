@@ -1,0 +1,17 @@
+Public Class FiltRateTests
+    <Fact>
+    Public Sub TitleAndBodyAreCutBetweenMarkersIgnoringCase()
+        Dim filter As New ClsFiltRate
+        Dim page = "<HTML><H1>Hello</H1><DIV>World</DIV></HTML>"
+        Assert.Equal("Hello", filter.HTML_T_FiltRate(page, "<h1>", "</h1>"))
+        Assert.Equal("World", filter.HTML_C_FiltRate(page, "<div>", "</div>"))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingMarkerBeforeOpeningOneGivesEmptyText()
+        Dim filter As New ClsFiltRate
+        Dim page = "</b>x<b>y"
+        Assert.Equal("", filter.HTML_T_FiltRate(page, "<b>", "</b>"))
+        Assert.Equal("", filter.HTML_C_FiltRate(page, "<b>", "</b>"))
+    End Sub
+End Class
