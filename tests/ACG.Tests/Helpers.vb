@@ -92,15 +92,21 @@ Public Module Articles
         Type(main, "TxtDBPath", database)
         Type(main, "TxtClassID", "7")
         Click(main, "BtnOPApply")
-        Type(main, "TxtComUrl", url)
-        Type(main, "TxtNFrom", CStr(first))
-        Type(main, "TxtNTo", CStr(last))
-        Run(Sub() Find(Of CheckBox)(main, "CheUseFormat").Checked = False)
-        Click(main, "BtnSUApply")
+        SetAddress(main, url, CStr(first), CStr(last), 0)
         Type(main, "TxtTBS", "<h1>")
         Type(main, "TxtTAE", "</h1>")
         Type(main, "TxtCBS", "<div>")
         Type(main, "TxtCAE", "</div>")
         Click(main, "BtnFRApply")
+    End Sub
+
+    ''' <summary>Fills and applies the address settings; digits 0 leaves format off.</summary>
+    Public Sub SetAddress(ByVal main As frmMain, ByVal url As String, ByVal first As String, ByVal last As String, ByVal digits As Integer)
+        Type(main, "TxtComUrl", url)
+        Type(main, "TxtNFrom", first)
+        Type(main, "TxtNTo", last)
+        Run(Sub() Find(Of CheckBox)(main, "CheUseFormat").Checked = digits > 0)
+        If digits > 0 Then Run(Sub() Find(Of NumericUpDown)(main, "NUDForceFormat").Value = digits)
+        Click(main, "BtnSUApply")
     End Sub
 End Module

@@ -1,11 +1,6 @@
 Public Class TaskListTests
     Private Sub Generate(ByVal main As frmMain, ByVal url As String, ByVal first As String, ByVal last As String, ByVal digits As Integer)
-        Type(main, "TxtComUrl", url)
-        Type(main, "TxtNFrom", first)
-        Type(main, "TxtNTo", last)
-        Run(Sub() Find(Of CheckBox)(main, "CheUseFormat").Checked = digits > 0)
-        If digits > 0 Then Run(Sub() Find(Of NumericUpDown)(main, "NUDForceFormat").Value = digits)
-        Click(main, "BtnSUApply")
+        SetAddress(main, url, first, last, digits)
         Click(main, "BtnCleanTask")
         Click(main, "BtnFndTask")
     End Sub
