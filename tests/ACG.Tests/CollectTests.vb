@@ -2,7 +2,7 @@ Imports System.Threading
 
 Public Class CollectTests
     Private Sub WaitUntilDone(ByVal main As frmMain)
-        WaitFor(Function() Items(main, "ListTask").Length = 0 AndAlso Find(Of Button)(main, "BtnStartC").Enabled)
+        WaitFor(Function() Find(Of ListBox)(main, "ListTask").Items.Count = 0 AndAlso Find(Of Button)(main, "BtnStartC").Enabled)
     End Sub
 
     <Fact>

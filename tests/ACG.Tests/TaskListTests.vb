@@ -34,7 +34,7 @@ Public Class TaskListTests
             Configure(main, "articles.mdb", server.Url & "m*.html", 1, 4)
             Click(main, "BtnFndTask")
             Click(main, "BtnStartC")
-            WaitFor(Function() Items(main, "ListError").Length = 4 AndAlso Find(Of Button)(main, "BtnStartC").Enabled)
+            WaitFor(Function() Find(Of ListBox)(main, "ListError").Items.Count = 4 AndAlso Find(Of Button)(main, "BtnStartC").Enabled)
             Click(main, "BtnAddErrList")
             ' One entry a list: Mono's ListBox does not move the selection down as entries go.
             Run(Sub() Find(Of ListBox)(main, "ListTask").SetSelected(1, True))

@@ -22,6 +22,9 @@ Public Module Ui
                 Dim answerer As New Windows.Forms.Timer With {.Interval = 100}
                 AddHandler answerer.Tick, AddressOf Answer
                 answerer.Start()
+                ' Under Mono a list that the worker thread changes while it is painted throws here;
+                ' the next paint draws it right, and the message loop must go on.
+                AddHandler Application.ThreadException, Sub(s, e) Console.WriteLine(e.Exception)
                 ready.Set()
                 Application.Run()
             End Sub)
