@@ -1,14 +1,14 @@
 Public Class ClsFiltRate
     ''' <summary>
-    ''' Returns the text between the first TBS and the first TAE, ignoring case, or empty unless TAE
-    ''' comes later.
+    ''' Returns the text between the first TBS and the first TAE after it, ignoring case, or empty
+    ''' where no TAE follows.
     ''' </summary>
     Public Function HTML_T_FiltRate(ByVal MyHTML As String, ByVal TBS As String, ByVal TAE As String) As String
         Dim mytitle As String = ""
         Dim StarT, EndT As Long
         ' For example, "<b>Hi</b>" with "<b>" and "</b>" gives StarT 4 and EndT 6, so "Hi".
         StarT = InStr(1, MyHTML, TBS, 1) + Len(TBS)
-        EndT = InStr(1, MyHTML, TAE, 1)
+        EndT = InStr(StarT, MyHTML, TAE, 1)
         If EndT > StarT Then
             mytitle = Mid(MyHTML, StarT, EndT - StarT)
         End If
@@ -18,7 +18,7 @@ Public Class ClsFiltRate
         Dim mycontent As String = ""
         Dim StarC, EndC As Long
         StarC = InStr(1, MyHTML, CBS, 1) + Len(CBS)
-        EndC = InStr(1, MyHTML, CAE, 1)
+        EndC = InStr(StarC, MyHTML, CAE, 1)
         If EndC > StarC Then
             mycontent = Mid(MyHTML, StarC, EndC - StarC)
         End If

@@ -1,8 +1,8 @@
 Public Class FiltRateTests
     <Fact>
-    Public Sub TitleAndBodyAreCutBetweenMarkersIgnoringCase()
+    Public Sub TitleAndBodyAreCutBetweenMarkerAndTheClosingOneAfterItIgnoringCase()
         Dim filter As New ClsFiltRate
-        Dim page = "<HTML><H1>Hello</H1><DIV>World</DIV></HTML>"
+        Dim page = "<HTML><P>a</H1></DIV></P><H1>Hello</H1><DIV>World</DIV></HTML></DIV>"
         Assert.Equal("Hello", filter.HTML_T_FiltRate(page, "<h1>", "</h1>"))
         Assert.Equal("World", filter.HTML_C_FiltRate(page, "<div>", "</div>"))
     End Sub
