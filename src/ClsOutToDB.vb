@@ -2,12 +2,14 @@ Imports System.Data.OleDb
 Public Class ClsOutToDB
     ''' <summary>
     ''' Inserts one article row, with its category taken from ModPubData.ClassID, into the Access
-    ''' file at ModPubData.DBPath. Returns True once the insert has run.
+    ''' file at ModPubData.DBPath. Returns True once the insert has run, or False where the file
+    ''' cannot be opened or the insert fails.
     ''' </summary>
     Public Function OutToDB(ByVal title As String, ByVal content As String) As Boolean
         Dim connection As OleDbConnection
         Dim command As OleDbCommand
         Dim MyStr1 As String
+        On Error Resume Next
         OutToDB = False
         Dim MyStr2 = "Provider=Microsoft.Jet.OLEDB.4.0"
         MyStr1 = "Data Source=" & ModPubData.DBPath

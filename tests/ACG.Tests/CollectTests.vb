@@ -49,6 +49,21 @@ Public Class CollectTests
     End Sub
 
     <Fact>
+    Public Sub CollectIntoPathThatNamesNoFileListsThePagesAsErrorsAndGoesOn()
+        Using server As New PageServer
+            server.Add("d1")
+            server.Add("d2")
+            Dim main = OpenMain()
+            Configure(main, IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".mdb"), server.Url & "d*.html", 1, 2)
+            Click(main, "BtnFndTask")
+            Click(main, "BtnStartC")
+            WaitUntilDone(main)
+            Assert.Equal({server.Url & "d1.html", server.Url & "d2.html"}, Items(main, "ListError"))
+            Assert.True(Run(Function() main.Visible))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub PauseHoldsContinueResumesAndStopLeavesTasksToContinue()
         Dim database = Articles.Create()
         Using server As New PageServer With {.Delay = 400}
