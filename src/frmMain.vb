@@ -277,10 +277,9 @@ L0:
         End If
     End Sub
     Private Sub frmMain_Activated(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Activated
-        ' Every activation of the form assigns a new, unstarted thread. The start, pause, stop
-        ' and continue buttons test the state of whichever thread this field holds at that
-        ' moment.
-        CollectionThread = New Thread(AddressOf Collection)
+        ' The first activation makes the unstarted thread that 开始采集 starts. Later ones keep the
+        ' thread that runs, so pause, stop and continue act on it.
+        If CollectionThread Is Nothing Then CollectionThread = New Thread(AddressOf Collection)
     End Sub
     Private Sub CheUseFormat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheUseFormat.CheckedChanged
         If CheUseFormat.Checked = True Then

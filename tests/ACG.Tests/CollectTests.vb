@@ -67,14 +67,19 @@ Public Class CollectTests
     Public Sub PauseHoldsContinueResumesAndStopLeavesTasksToContinue()
         Dim database = Articles.Create()
         Using server As New PageServer With {.Delay = 400}
-            Dim names = {"p1", "p2", "p3", "p4", "p5", "p6"}
+            Dim names = {"p1", "p2", "p3", "p4", "p5", "p6", "p7", "p8"}
             For Each name In names
                 server.Add(name)
             Next
             Dim main = OpenMain()
-            Configure(main, database, server.Url & "p*.html", 1, 6)
+            Configure(main, database, server.Url & "p*.html", 1, 8)
             Click(main, "BtnFndTask")
             Click(main, "BtnStartC")
+            ' Another window takes the focus, then the program's window gets it back.
+            Dim other = Run(Function() New Form)
+            Activate(other)
+            Activate(main)
+            Run(Sub() other.Close())
             Click(main, "BtnPauseC")
             ' The suspend takes hold once the page that the worker waits for has arrived.
             Thread.Sleep(1000)

@@ -35,7 +35,7 @@ Public Module Ui
     End Sub
 
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
-        For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is frmMain).ToList()
+        For Each dialog In Application.OpenForms.Cast(Of Form).Where(Function(f) Not TypeOf f Is frmMain AndAlso f.GetType() IsNot GetType(Form)).ToList()
             Dim nameBox = Descendants(dialog).OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
             If nameBox IsNot Nothing AndAlso dialog.AcceptButton IsNot Nothing Then
                 Messages.Add(dialog.Text & ": " & String.Join(" ", Descendants(dialog).OfType(Of ComboBox).Select(Function(c) c.Text)))
@@ -80,18 +80,22 @@ Public Module Ui
     ''' <summary>Opens the main window and waits until it is activated, as at the program's start.</summary>
     Public Function OpenMain() As frmMain
         CloseAll()
-        Dim activated = False
-        Dim main = Run(Function()
-                           Dim form As New frmMain
-                           AddHandler form.Activated, Sub() activated = True
-                           form.Show()
-                           form.Activate()
-                           Return form
-                       End Function)
-        WaitFor(Function() activated)
+        Dim main = Run(Function() New frmMain)
+        Activate(main)
         Messages.Clear()
         Return main
     End Function
+
+    ''' <summary>Shows the window, asks the window manager to bring it to the front and waits until it is activated.</summary>
+    Public Sub Activate(ByVal window As Form)
+        Dim activated = False
+        Run(Sub()
+                AddHandler window.Activated, Sub() activated = True
+                window.Show()
+                window.Activate()
+            End Sub)
+        WaitFor(Function() activated)
+    End Sub
 
     Public Function Find(Of T As Control)(ByVal main As frmMain, ByVal name As String) As T
         Return Run(Function() CType(main.Controls.Find(name, True)(0), T))
