@@ -146,9 +146,10 @@ L0:
     Private Sub BtnRemoveTask_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnRemoveTask.Click
         '移除任务
         While ListTask.SelectedItems.Count <> 0
-            ' SelectedItem is the first selected entry. Removing it shrinks SelectedItems, so
-            ' the loop ends once nothing is selected.
-            ListTask.Items.Remove(ListTask.SelectedItem)
+            ' The last selected entry goes first, by its index, so the indices of the others stay
+            ' as they are. Removing it shrinks SelectedItems, so the loop ends once nothing is
+            ' selected.
+            ListTask.Items.RemoveAt(ListTask.SelectedIndices(ListTask.SelectedIndices.Count - 1))
         End While
     End Sub
     ''' <summary>
@@ -227,7 +228,7 @@ L0:
     Private Sub BtnRemoveError_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnRemoveError.Click
         '移除任务
         While ListError.SelectedItems.Count <> 0
-            ListError.Items.Remove(ListError.SelectedItem)
+            ListError.Items.RemoveAt(ListError.SelectedIndices(ListError.SelectedIndices.Count - 1))
         End While
     End Sub
     Private Sub BtnAddErrList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BtnAddErrList.Click

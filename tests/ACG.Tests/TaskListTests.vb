@@ -36,12 +36,13 @@ Public Class TaskListTests
             Click(main, "BtnStartC")
             WaitFor(Function() Find(Of ListBox)(main, "ListError").Items.Count = 4 AndAlso Find(Of Button)(main, "BtnStartC").Enabled)
             Click(main, "BtnAddErrList")
-            ' One entry a list: Mono's ListBox does not move the selection down as entries go.
-            Run(Sub() Find(Of ListBox)(main, "ListTask").SetSelected(1, True))
-            Run(Sub() Find(Of ListBox)(main, "ListError").SetSelected(1, True))
+            For Each list In {"ListTask", "ListError"}
+                Run(Sub() Find(Of ListBox)(main, list).SetSelected(0, True))
+                Run(Sub() Find(Of ListBox)(main, list).SetSelected(2, True))
+            Next
             Click(main, "BtnRemoveTask")
             Click(main, "BtnRemoveError")
-            Dim left = {server.Url & "m1.html", server.Url & "m3.html", server.Url & "m4.html"}
+            Dim left = {server.Url & "m2.html", server.Url & "m4.html"}
             Assert.Equal(left, Items(main, "ListTask"))
             Assert.Equal(left, Items(main, "ListError"))
             Click(main, "BtnCleanTask")
