@@ -8,10 +8,11 @@ Public Class FiltRateTests
     End Sub
 
     <Fact>
-    Public Sub ClosingMarkerBeforeOpeningOneGivesEmptyText()
+    Public Sub ClosingMarkerBeforeOpeningOneOrWithoutOneGivesEmptyText()
         Dim filter As New ClsFiltRate
-        Dim page = "</b>x<b>y"
-        Assert.Equal("", filter.HTML_T_FiltRate(page, "<b>", "</b>"))
-        Assert.Equal("", filter.HTML_C_FiltRate(page, "<b>", "</b>"))
+        For Each page In {"</b>x<b>y", "Lead text</b>"}
+            Assert.Equal("", filter.HTML_T_FiltRate(page, "<b>", "</b>"))
+            Assert.Equal("", filter.HTML_C_FiltRate(page, "<b>", "</b>"))
+        Next
     End Sub
 End Class
