@@ -192,26 +192,30 @@ L0:
     Sub Collection()
         Dim i As Integer
         Dim HTMLTemp As String
+        Dim TaskUrl As String
         For i = 0 To ListTask.Items.Count - 1
-            ' The loop count is fixed when the loop starts. Every branch removes the first
-            ' item, so index 0 is always the next address to process and the list is empty
-            ' when the loop ends.
-            HTMLTemp = ClsDownLoad.PageDownLoad(CType(ListTask.Items.Item(0), String))
+            ' The loop count is fixed when the loop starts. Every branch removes the address
+            ' taken from index 0, so index 0 is always the next address to process. The loop
+            ' ends early once the user has emptied the list, and an address the user removed
+            ' during its download is not removed again in place of the next one.
+            If ListTask.Items.Count = 0 Then Exit For
+            TaskUrl = CType(ListTask.Items.Item(0), String)
+            HTMLTemp = ClsDownLoad.PageDownLoad(TaskUrl)
             If HTMLTemp <> "" Then
                 ' Title and body are both cut from the same downloaded page. If OutToDB
                 ' returns anything but True, the address moves to the error list instead of
                 ' being dropped.
                 If ClsOutToDB.OutToDB(ClsFiltRate.HTML_T_FiltRate(HTMLTemp, ModPubData.TBS, ModPubData.TAE), ClsFiltRate.HTML_C_FiltRate(HTMLTemp, ModPubData.CBS, ModPubData.CAE)) = True Then
-                    ListTask.Items.Remove(ListTask.Items.Item(0))
+                    ListTask.Items.Remove(TaskUrl)
                 Else
-                    ListError.Items.Add(ListTask.Items.Item(0))
-                    ListTask.Items.Remove(ListTask.Items.Item(0))
+                    ListError.Items.Add(TaskUrl)
+                    ListTask.Items.Remove(TaskUrl)
                 End If
             Else
                 ' An empty download result is treated as a failed page, and the address is
                 ' kept for a later retry.
-                ListError.Items.Add(ListTask.Items.Item(0))
-                ListTask.Items.Remove(ListTask.Items.Item(0))
+                ListError.Items.Add(TaskUrl)
+                ListTask.Items.Remove(TaskUrl)
             End If
             Application.DoEvents()
         Next

@@ -23,6 +23,24 @@ Public Class CollectTests
     End Sub
 
     <Fact>
+    Public Sub ClearingTheTasksWhileCollectingEndsTheRunAfterThePageUnderWay()
+        Dim database = Articles.Create()
+        Using server As New PageServer With {.Delay = 1000}
+            server.Add("e1")
+            server.Add("e2")
+            Dim main = OpenMain()
+            Configure(main, database, server.Url & "e*.html", 1, 2)
+            Click(main, "BtnFndTask")
+            Click(main, "BtnStartC")
+            Thread.Sleep(300)
+            Click(main, "BtnCleanTask")
+            WaitUntilDone(main)
+            Assert.Equal({"Title e1|Body e1|7"}, Rows(database))
+            Assert.Empty(Items(main, "ListError"))
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StartWithoutTasksGivesMessage()
         Dim main = OpenMain()
         Click(main, "BtnStartC")
