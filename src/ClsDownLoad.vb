@@ -3,11 +3,12 @@ Public Class ClsDownLoad
     Public Function PageDownLoad(ByVal MyUrl As String) As String
         Dim wbrue As WebResponse
         Dim mystr As String = ""
-        Dim MyUri As Uri = New Uri(MyUrl)
-        Dim Myrq As WebRequest = WebRequest.Create(MyUri)
         Dim sr As IO.StreamReader
         Try
-            ' A failed request returns an empty string, which looks the same as an empty page.
+            ' A failed request, or an address that is no valid URI, returns an empty string,
+            ' which looks the same as an empty page.
+            Dim MyUri As Uri = New Uri(MyUrl)
+            Dim Myrq As WebRequest = WebRequest.Create(MyUri)
             wbrue = Myrq.GetResponse
         Catch ex As Exception
             If Not ex Is Nothing Then

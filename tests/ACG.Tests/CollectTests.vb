@@ -41,6 +41,11 @@ Public Class CollectTests
     End Sub
 
     <Fact>
+    Public Sub AddressThatIsNoValidUriDownloadsAsEmptyPage()
+        Assert.Equal("", New ClsDownLoad().PageDownLoad("www.example.invalid/a1.html"))
+    End Sub
+
+    <Fact>
     Public Sub StartWithoutTasksGivesMessage()
         Dim main = OpenMain()
         Click(main, "BtnStartC")
