@@ -286,6 +286,11 @@ L0:
         ' thread that runs, so pause, stop and continue act on it.
         If CollectionThread Is Nothing Then CollectionThread = New Thread(AddressOf Collection)
     End Sub
+    Private Sub frmMain_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
+        ' A paused thread would keep the process alive after the window has gone. Like a
+        ' running one, it goes on and ends the process once the tasks are done.
+        If (CollectionThread.ThreadState And (System.Threading.ThreadState.Suspended Or System.Threading.ThreadState.SuspendRequested)) <> 0 Then CollectionThread.Resume()
+    End Sub
     Private Sub CheUseFormat_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheUseFormat.CheckedChanged
         If CheUseFormat.Checked = True Then
             NUDForceFormat.Enabled = True

@@ -46,6 +46,22 @@ Public Class CollectTests
     End Sub
 
     <Fact>
+    Public Sub ClosingThePausedWindowLetsTheCollectionFinishAsWhenRunning()
+        Dim database = Articles.Create()
+        Using server As New PageServer With {.Delay = 300}
+            server.Add("w1")
+            server.Add("w2")
+            Dim main = OpenMain()
+            Configure(main, database, server.Url & "w*.html", 1, 2)
+            Click(main, "BtnFndTask")
+            Click(main, "BtnStartC")
+            Click(main, "BtnPauseC")
+            Run(Sub() main.Close())
+            WaitFor(Function() Rows(database).Count = 2)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub StartWithoutTasksGivesMessage()
         Dim main = OpenMain()
         Click(main, "BtnStartC")
