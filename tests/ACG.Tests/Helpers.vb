@@ -100,6 +100,15 @@ Public Module Articles
         Click(main, "BtnFRApply")
     End Sub
 
+    ''' <summary>Opens the main window, configures it as Configure does, makes the task list and starts collecting.</summary>
+    Public Function StartCollecting(ByVal database As String, ByVal url As String, ByVal first As Integer, ByVal last As Integer) As frmMain
+        Dim main = OpenMain()
+        Configure(main, database, url, first, last)
+        Click(main, "BtnFndTask")
+        Click(main, "BtnStartC")
+        Return main
+    End Function
+
     ''' <summary>Fills and applies the address settings; digits 0 leaves format off.</summary>
     Public Sub SetAddress(ByVal main As frmMain, ByVal url As String, ByVal first As String, ByVal last As String, ByVal digits As Integer)
         Type(main, "TxtComUrl", url)

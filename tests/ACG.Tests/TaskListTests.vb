@@ -30,10 +30,7 @@ Public Class TaskListTests
     <Fact>
     Public Sub RemoveAndCleanEditTaskAndErrorLists()
         Using server As New PageServer
-            Dim main = OpenMain()
-            Configure(main, "articles.mdb", server.Url & "m*.html", 1, 4)
-            Click(main, "BtnFndTask")
-            Click(main, "BtnStartC")
+            Dim main = StartCollecting("articles.mdb", server.Url & "m*.html", 1, 4)
             WaitFor(Function() Find(Of ListBox)(main, "ListError").Items.Count = 4 AndAlso Find(Of Button)(main, "BtnStartC").Enabled)
             Click(main, "BtnAddErrList")
             For Each list In {"ListTask", "ListError"}
