@@ -8,24 +8,24 @@ Public Class ClsOutToDB
     Public Function OutToDB(ByVal title As String, ByVal content As String) As Boolean
         Dim connection As OleDbConnection
         Dim command As OleDbCommand
-        Dim MyStr1 As String
+        Dim MyDataSource As String
         On Error Resume Next
         OutToDB = False
-        Dim MyStr2 = "Provider=Microsoft.Jet.OLEDB.4.0"
-        MyStr1 = "Data Source=" & ModPubData.DBPath
-        connection = New OleDbConnection(MyStr2 & ";" & MyStr1)
+        Dim MyProvider = "Provider=Microsoft.Jet.OLEDB.4.0"
+        MyDataSource = "Data Source=" & ModPubData.DBPath
+        connection = New OleDbConnection(MyProvider & ";" & MyDataSource)
         connection.Open()
-        Dim sqlSelect As String = "Insert Into tblarticle (article_title,article_content,article_class) Values (@article_title,@article_content,@article_class)"
-        command = New OleDbCommand(sqlSelect, connection)
+        Dim sqlInsert As String = "Insert Into tblarticle (article_title,article_content,article_class) Values (@article_title,@article_content,@article_class)"
+        command = New OleDbCommand(sqlInsert, connection)
         ' OLE DB binds these by position, not by name, so the Add order must follow the Values
         ' list.
-        command.Parameters.Add(New OleDbParameter("@rticle_title", _
+        command.Parameters.Add(New OleDbParameter("@article_title", _
                               OleDbType.Char))
         command.Parameters.Add(New OleDbParameter("@article_content", _
                               OleDbType.Char))
         command.Parameters.Add(New OleDbParameter("@article_class", _
                               OleDbType.Integer))
-        command.Parameters("@rticle_title").Value = title
+        command.Parameters("@article_title").Value = title
         command.Parameters("@article_content").Value = content
         command.Parameters("@article_class").Value = ModPubData.ClassID
         command.ExecuteNonQuery()
