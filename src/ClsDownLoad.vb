@@ -1,7 +1,7 @@
 Imports System.Net
 Public Class ClsDownLoad
     Public Function PageDownLoad(ByVal MyUrl As String) As String
-        Dim wbrue As WebResponse
+        Dim MyResponse As WebResponse
         Dim mystr As String = ""
         Dim sr As IO.StreamReader
         Try
@@ -9,14 +9,12 @@ Public Class ClsDownLoad
             ' which looks the same as an empty page.
             Dim MyUri As Uri = New Uri(MyUrl)
             Dim Myrq As WebRequest = WebRequest.Create(MyUri)
-            wbrue = Myrq.GetResponse
+            MyResponse = Myrq.GetResponse
         Catch ex As Exception
-            If Not ex Is Nothing Then
-                Return mystr
-            End If
+            Return mystr
         End Try
         ' Decodes with the system ANSI code page.
-        sr = New IO.StreamReader(wbrue.GetResponseStream, System.Text.Encoding.Default)
+        sr = New IO.StreamReader(MyResponse.GetResponseStream, System.Text.Encoding.Default)
         mystr = sr.ReadToEnd
         sr.Close()
         Return mystr
