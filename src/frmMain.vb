@@ -18,12 +18,12 @@ Public Class frmMain
 #End Region
 #Region "浏览文件"
     Private Sub BtnBrowse_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnBrowse.Click
-        Dim BRScript As New OpenFileDialog
+        Dim BrowseF As New OpenFileDialog
         ' Only .mdb files are offered. The chosen path is shown in the box but takes effect
         ' only after Apply.
-        BRScript.Filter = "Access Files|*.mdb"
-        If BRScript.ShowDialog = DialogResult.OK Then
-            TxtDBPath.Text = BRScript.FileName
+        BrowseF.Filter = "Access Files|*.mdb"
+        If BrowseF.ShowDialog = DialogResult.OK Then
+            TxtDBPath.Text = BrowseF.FileName
         End If
     End Sub
 #End Region
